@@ -1,0 +1,3 @@
+Public Class Inscription
+
+End Class

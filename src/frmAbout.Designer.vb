@@ -1,0 +1,83 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmAbout
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.lbl_title = New System.Windows.Forms.Label()
+        Me.lbl_version = New System.Windows.Forms.Label()
+        Me.lbl_description = New System.Windows.Forms.Label()
+        Me.btn_ok = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'lbl_title
+        '
+        Me.lbl_title.Location = New System.Drawing.Point(12, 12)
+        Me.lbl_title.Name = "lbl_title"
+        Me.lbl_title.Size = New System.Drawing.Size(360, 20)
+        '
+        'lbl_version
+        '
+        Me.lbl_version.Location = New System.Drawing.Point(12, 40)
+        Me.lbl_version.Name = "lbl_version"
+        Me.lbl_version.Size = New System.Drawing.Size(360, 20)
+        '
+        'lbl_description
+        '
+        Me.lbl_description.Location = New System.Drawing.Point(12, 68)
+        Me.lbl_description.Name = "lbl_description"
+        Me.lbl_description.Size = New System.Drawing.Size(360, 60)
+        '
+        'btn_ok
+        '
+        Me.btn_ok.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btn_ok.Location = New System.Drawing.Point(297, 130)
+        Me.btn_ok.Name = "btn_ok"
+        Me.btn_ok.Size = New System.Drawing.Size(75, 23)
+        Me.btn_ok.TabIndex = 0
+        Me.btn_ok.Text = "&OK"
+        Me.btn_ok.UseVisualStyleBackColor = True
+        '
+        'frmAbout
+        '
+        Me.AcceptButton = Me.btn_ok
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.btn_ok
+        Me.ClientSize = New System.Drawing.Size(384, 165)
+        Me.Controls.Add(Me.btn_ok)
+        Me.Controls.Add(Me.lbl_title)
+        Me.Controls.Add(Me.lbl_version)
+        Me.Controls.Add(Me.lbl_description)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmAbout"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "About Duodecim Scripta"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents lbl_title As System.Windows.Forms.Label
+    Friend WithEvents lbl_version As System.Windows.Forms.Label
+    Friend WithEvents lbl_description As System.Windows.Forms.Label
+    Friend WithEvents btn_ok As System.Windows.Forms.Button
+End Class
