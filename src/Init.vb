@@ -578,6 +578,7 @@ Module Init
     Sub SetupNewGame()
         ' The board is reset first, so pawns and images are back at start before the first prompt.
         ResetBoard()
+        ResetDice()
         DiceClickBeingProcessed = False
         MainFrm.pb_crown.Visible = False
         MainFrm.pb_crown.SendToBack()
@@ -617,9 +618,8 @@ Module Init
         Dim myIDX As Integer = 0
         ' Maak alle cellen op Board LEEG
         For Each cel As PictureBox In MainFrm.Controls.OfType(Of PictureBox)()
-            ' Only names beginning with c_ are cleared here, both image and tag. The entry rows
-            ' get only their image cleared on the next lines.
-            If InStr("c_", Left(cel.Name, 2)) = 1 Then              ' Omvat alle cellen met een naam beginnende met "c_"
+            ' Every board cell (track c, entry rows g and r) loses both its image and its tag.
+            If InStr("crg", Left(cel.Name, 1)) Then                 ' Omvat alle cellen met een naam beginnende met c, r of g
                 cel.Image = Nothing
                 cel.Tag = ""
             End If

@@ -93,9 +93,7 @@ Module MainMod
 
                 End Select
                 If PossibleMoves Is Nothing Then
-
-                    Bericht(PlayerSequence(CurrentPlayer).myAlias & " has no possible moves. Turn goes to next player.")
-                    SwapPlayers()
+                    ' AnalyseGreenMoves / AnalyseRedMoves have already passed the turn.
                     Exit Sub
                 End If
                 Application.DoEvents()

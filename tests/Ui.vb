@@ -1,13 +1,29 @@
+Imports System.IO
 Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
 ''' Runs the tests' steps on one STA thread with a message loop, the thread that owns MainFrm's
-''' default instance, as the program's own start does.
+''' default instance, as the program's own start does. Modal dialogs that open meanwhile are
+''' answered from a timer: with the answers a test gives, in order, else closed and reported.
 ''' </summary>
 Friend Module Ui
     Private Invoker As Control
     Private Quitting As Boolean
+    Private WithEvents Clock As System.Windows.Forms.Timer
+    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Private ReadOnly Unexpected As New List(Of String)
+    Private ReadOnly Answered As New List(Of Form)
+
+    ''' <summary>
+    ''' What each dialog answered in this step said: a message box's text, else the form's title.
+    ''' </summary>
+    Public ReadOnly Seen As New List(Of String)
+
+    Public ReadOnly Yes As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+    Public ReadOnly No As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
+    Public ReadOnly Ok As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
+    Public ReadOnly Cancel As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
 
     ''' <summary>
     ''' Runs body on the UI thread and rethrows what it threw.
@@ -18,6 +34,8 @@ Friend Module Ui
             Dim uiThread As New Thread(Sub()
                                            Invoker = New Control()
                                            Invoker.CreateControl()
+                                           Clock = New System.Windows.Forms.Timer With {.Interval = 50}
+                                           Clock.Start()
                                            ready.Set()
                                            Do Until Quitting
                                                Application.DoEvents()
@@ -31,6 +49,7 @@ Friend Module Ui
         End If
         Dim failure As Exception = Nothing
         Invoker.Invoke(New MethodInvoker(Sub()
+                                             Answers.Clear() : Seen.Clear() : Unexpected.Clear()
                                              Try
                                                  body()
                                              Catch ex As Exception
@@ -38,7 +57,85 @@ Friend Module Ui
                                              End Try
                                          End Sub))
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+        If Unexpected.Count > 0 Then Throw New Exception("Unexpected dialog: " & String.Join(" | ", Unexpected))
     End Sub
+
+    ''' <summary>
+    ''' The answers for the next dialogs, one each, in order.
+    ''' </summary>
+    Sub Answer(ParamArray dialogAnswers() As Action(Of Form))
+        For Each a In dialogAnswers
+            Answers.Enqueue(a)
+        Next
+    End Sub
+
+    Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
+        For Each f As Form In Application.OpenForms
+            If f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f) Then
+                Clock.Stop()
+                ' Answered once each time it is shown: hiding it forgets the answer.
+                Answered.Add(f)
+                AddHandler f.VisibleChanged, AddressOf Forget
+                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Dim said As String = If(text Is Nothing, f.Text, CStr(text.GetValue(f)))
+                If Answers.Count > 0 Then
+                    Seen.Add(said)
+                    Answers.Dequeue()(f)
+                Else
+                    Unexpected.Add(said)
+                    f.DialogResult = DialogResult.Cancel
+                End If
+                Clock.Start()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub Forget(sender As Object, e As EventArgs)
+        Dim f As Form = DirectCast(sender, Form)
+        If Not f.Visible Then
+            Answered.Remove(f)
+            RemoveHandler f.VisibleChanged, AddressOf Forget
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lets the message loop run until done says True, or fails after the given seconds.
+    ''' </summary>
+    Sub WaitFor(done As Func(Of Boolean), Optional seconds As Integer = 30)
+        Dim limit As Date = Date.Now.AddSeconds(seconds)
+        Do Until done()
+            Assert.True(Date.Now < limit, "Timed out waiting")
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a control through its Click event, as a person's click does.
+    ''' </summary>
+    Sub Click(target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' A stand-in for the desktop's programs that open files and web addresses (xdg-open, and the
+    ''' CHM viewer that MONO_HELP_VIEWER names): it writes what it was handed to a file.
+    ''' </summary>
+    Function Opener() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "duodecim-tests")
+        Dim script As String = Path.Combine(folder, "xdg-open")
+        Dim handed As String = Path.Combine(folder, "handed.txt")
+        If Not File.Exists(script) Then
+            Directory.CreateDirectory(folder)
+            File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$@"" > " & handed & ".tmp && mv " & handed & ".tmp " & handed & vbLf)
+            Process.Start("chmod", "+x " & script).WaitForExit()
+            Environment.SetEnvironmentVariable("PATH", folder & ":" & Environment.GetEnvironmentVariable("PATH"))
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", script)
+        End If
+        File.Delete(handed)
+        Return handed
+    End Function
 
     ''' <summary>
     ''' Disposes MainFrm (closing it would end the process) and ends the message loop.
@@ -63,48 +160,64 @@ Friend Module Ui
 End Module
 
 ''' <summary>
-''' Answers the modal dialogs that open while it runs, one answer each, in order, and keeps what
-''' each one said (a message box's text, or another form's title).
+''' Positions and moves made as the program makes them.
 ''' </summary>
-Friend Class Dialogs
-    Implements IDisposable
+Friend Module Board
 
-    Public ReadOnly Seen As New List(Of String)
-    Private ReadOnly Answers As New Queue(Of Action(Of Form))
-    Private ReadOnly Answered As New List(Of Form)
-    Private WithEvents Clock As New System.Windows.Forms.Timer With {.Interval = 50}
-
-    Public Shared ReadOnly Yes As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
-    Public Shared ReadOnly No As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
-    Public Shared ReadOnly Ok As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.OK
-    Public Shared ReadOnly Cancel As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Cancel
-
-    Sub New(ParamArray answers() As Action(Of Form))
-        For Each answer In answers
-            Me.Answers.Enqueue(answer)
-        Next
-        Clock.Start()
+    ''' <summary>
+    ''' File > New Game ... (Yes to stop a running game), with the players chosen in ChoosePlayers.
+    ''' </summary>
+    Sub NewGame(frm As MainFrm, green As String, red As String, Optional greenName As String = "Player Green")
+        If GameStage = "Running" Then Ui.Answer(Ui.Yes)
+        Ui.Answer(Sub(f)
+                      Dim choose As ChoosePlayers = DirectCast(f, ChoosePlayers)
+                      choose.txt_green.Text = greenName
+                      choose.cb_green.SelectedItem = green
+                      choose.cb_red.SelectedItem = red
+                      choose.btn_ok.PerformClick()
+                  End Sub)
+        frm.NewGameToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
-        Answered.RemoveAll(Function(f) Not f.Visible)
-        For Each f As Form In Application.OpenForms
-            If f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f) AndAlso Answers.Count > 0 Then
-                Clock.Stop()
-                Answered.Add(f)
-                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                Seen.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                Answers.Dequeue()(f)
-                Clock.Start()
-                Exit For
+    ''' <summary>
+    ''' Moves count pieces of the colour from their Start onto the cell, as earlier moves would.
+    ''' </summary>
+    Sub Put(cell As PictureBox, color As String, count As Integer)
+        For i = 0 To Pawns.Length - 1
+            If count > 0 AndAlso Pawns(i).MyColor = color AndAlso Pawns(i).MyCurrentLocation.StartsWith("Start_") Then
+                Pawns(i).MyCurrentLocation = cell.Name
+                count -= 1
             End If
         Next
+        cell.Tag = color
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Clock.Dispose()
+    ''' <summary>
+    ''' A roll with known faces, handed on as Timer_Tick hands on its roll.
+    ''' </summary>
+    Sub Roll(frm As MainFrm, ParamArray faces() As Integer)
+        Dim dice() As PictureBox = {frm.Die1, frm.Die2, frm.Die3}
+        For i = 0 To faces.Length - 1
+            dice(i).Tag = faces(i)
+        Next
+        Waiting4Dice = False
+        ProcessThisTurn()
     End Sub
-End Class
+
+    ''' <summary>
+    ''' A press on the source and a drop on the target, as the cells' MouseDown and DragDrop
+    ''' handlers pass them on; the drop happens only where the press opened the target.
+    ''' </summary>
+    Sub Drag(source As PictureBox, target As PictureBox)
+        DoBoardMouseDown(source, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.True(target.AllowDrop, target.Name & " is not open for the drop")
+        DoBoardDragDrop(target, Nothing, source, target)
+    End Sub
+
+    Function PiecesOn(cell As String) As Integer
+        Return Pawns.Count(Function(p) p.MyCurrentLocation = cell)
+    End Function
+End Module
 
 ''' <summary>
 ''' All tests share one collection: they run one after another on the one UI thread.

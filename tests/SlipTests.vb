@@ -1,0 +1,51 @@
+<Collection("Game")>
+Public Class SlipTests
+
+    <Fact>
+    Public Sub NewGame_AfterStop_ClearsEveryBoardCell()
+        Ui.Run(Sub()
+                   Dim frm As MainFrm = Ui.Start()
+                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Roll(frm, 4, 1)
+                   Drag(frm.Start_Green, frm.g4)
+                   Drag(frm.g4, frm.c1)
+                   frm.StopGame.PerformClick()
+                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   For Each cell In {frm.c1, frm.g4}
+                       Assert.Null(cell.Image)
+                       Assert.Equal("", cell.Tag)
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewGame_AfterTheDiceWereSpent_StartsWithAllDiceEnabled()
+        Ui.Run(Sub()
+                   Dim frm As MainFrm = Ui.Start()
+                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   frm.Die1.Enabled = False
+                   frm.Die2.Enabled = False
+                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Assert.True(frm.Die1.Enabled And frm.Die2.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ComputerWithoutAMove_PassesTheTurnOnce()
+        Ui.Run(Sub()
+                   Dim frm As MainFrm = Ui.Start()
+                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   PlayerSequence(0).myTypeOfPlayer = ComputerOpponent
+                   For i = 0 To NumberOfPieces - 1
+                       Pawns(i).MyCurrentLocation = "park_green"
+                   Next
+                   Pawns(0).MyCurrentLocation = "c22"
+                   frm.c22.Tag = "Green"
+                   frm.Start_Green.Tag = ""
+                   Roll(frm, 5, 6)
+                   Assert.Equal(1, CurrentPlayer)
+                   Assert.True(Waiting4Dice)
+                   Assert.DoesNotContain("Player Red has no possible moves. Turn goes to next player.", frm.lst_log.Items.Cast(Of String))
+               End Sub)
+    End Sub
+End Class
