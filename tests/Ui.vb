@@ -119,20 +119,17 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' A stand-in for the desktop's programs that open files and web addresses (xdg-open, and the
-    ''' CHM viewer that MONO_HELP_VIEWER names): it writes what it was handed to a file.
+    ''' A stand-in for the CHM viewer that MONO_HELP_VIEWER names: a script that writes what it was
+    ''' handed to the file whose name this returns.
     ''' </summary>
-    Function Opener() As String
+    Function HelpViewer() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "duodecim-tests")
-        Dim script As String = Path.Combine(folder, "xdg-open")
+        Dim viewer As String = Path.Combine(folder, "viewer")
         Dim handed As String = Path.Combine(folder, "handed.txt")
-        If Not File.Exists(script) Then
-            Directory.CreateDirectory(folder)
-            File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$@"" > " & handed & ".tmp && mv " & handed & ".tmp " & handed & vbLf)
-            Process.Start("chmod", "+x " & script).WaitForExit()
-            Environment.SetEnvironmentVariable("PATH", folder & ":" & Environment.GetEnvironmentVariable("PATH"))
-            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", script)
-        End If
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$@"" > " & handed & ".tmp && mv " & handed & ".tmp " & handed & vbLf)
+        Process.Start("chmod", "+x " & viewer).WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
         File.Delete(handed)
         Return handed
     End Function
