@@ -31,8 +31,7 @@ Public Class GameTests
     <Fact>
     Public Sub NewGame_WhileRunning_AsksFirst_NoKeepsTheGame()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Roll(frm, 1, 2)
                    Drag(frm.Start_Green, frm.g1)
                    Ui.Answer(Ui.No)
@@ -56,8 +55,7 @@ Public Class GameTests
     <Fact>
     Public Sub Cast_RollsTheDiceAndTellsThePersonToMove()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Ui.Click(frm.pb_cast)
                    Assert.True(frm.Timer.Enabled)
                    WaitFor(Function() Waiting4Selection)
@@ -70,8 +68,7 @@ Public Class GameTests
     <Fact>
     Public Sub Cast_WithoutAMove_PassesTheTurn()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    For i = 0 To NumberOfPieces - 1
                        Pawns(i).MyCurrentLocation = "park_green"
                    Next
@@ -86,8 +83,7 @@ Public Class GameTests
     <Fact>
     Public Sub Move_FromStartIntoTheRowAlongItAndOntoTheTrack_SpendsTheDiceAndEndsTheTurn()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Roll(frm, 2, 3)
                    Drag(frm.Start_Green, frm.g2)
                    Assert.False(frm.Die1.Enabled)
@@ -109,8 +105,7 @@ Public Class GameTests
     <Fact>
     Public Sub Strike_SendsTheEnemyPieceBackToItsStart()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Put(frm.c3, "Green", 1)
                    Put(frm.c5, "Red", 1)
                    Roll(frm, 2, 6)
@@ -124,8 +119,7 @@ Public Class GameTests
     <Fact>
     Public Sub PileDrag_UnderMonoWithoutUser32_MovesOnePiece()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Put(frm.c3, "Green", 2)
                    Roll(frm, 2, 5)
                    Drag(frm.c3, frm.c5)
@@ -138,8 +132,7 @@ Public Class GameTests
     <Fact>
     Public Sub MoveList_PerformSelectedMove_CarriesItOut_ExitCarriesOutNone()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Roll(frm, 2, 3)
                    Ui.Answer(Sub(f) DirectCast(f, MovesFrm).btn_exit.PerformClick())
                    Ui.Click(frm.move_options)
@@ -171,8 +164,7 @@ Public Class GameTests
     <Fact>
     Public Sub Win_LastPieceBorneOff_CrownsTheWinnerAndIdlesTheGame()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Put(frm.park_green, "Green", 5)
                    Put(frm.c22, "Green", 1)
                    Roll(frm, 3, 1)
@@ -187,8 +179,7 @@ Public Class GameTests
     <Fact>
     Public Sub Stop_IdlesTheGameAndTurnsOffCastAndMoves()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    frm.StopGame.PerformClick()
                    Assert.Equal("Idle", GameStage)
                    Assert.Equal("Game Idle", frm.txt_info.Text)
@@ -199,8 +190,7 @@ Public Class GameTests
     <Fact>
     Public Sub ClearButton_EmptiesTheGameLog()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    frm.btn_clear.PerformClick()
                    Assert.Empty(frm.lst_log.Items)
                End Sub)

@@ -49,8 +49,7 @@ Public Class MenuTests
     <Fact>
     Public Sub Settings_WhileAGameRuns_AreRefused()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Ui.Answer(Ui.Ok)
                    frm.SettingsToolStripMenuItem.PerformClick()
                    Assert.Equal("Settings cannot be changed during a running Game.", Ui.Seen.Last())
@@ -60,8 +59,7 @@ Public Class MenuTests
     <Fact>
     Public Sub Exit_WhileAGameRuns_AsksFirst_AndCancelOrNoKeepsTheWindow()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Ui.Answer(Ui.Cancel, Ui.No)
                    frm.ExitGameToolStripMenuItem.PerformClick()
                    Assert.Equal("Game continues..", frm.status.Text)

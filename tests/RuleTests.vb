@@ -4,12 +4,6 @@
 <Collection("Game")>
 Public Class RuleTests
 
-    Private Shared Function NewBoard() As MainFrm
-        Dim frm As MainFrm = Ui.Start()
-        NewGame(frm, HumanOpponent, HumanOpponent)
-        Return frm
-    End Function
-
     <Fact>
     Public Sub ValidateMove_RefusesPast25_BearsOffAtExactly25_RefusesMoreEnemiesThanAreMoving()
         Ui.Run(Sub()

@@ -4,8 +4,7 @@ Public Class SlipTests
     <Fact>
     Public Sub NewGame_AfterStop_ClearsEveryBoardCell()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    Roll(frm, 4, 1)
                    Drag(frm.Start_Green, frm.g4)
                    Drag(frm.g4, frm.c1)
@@ -21,8 +20,7 @@ Public Class SlipTests
     <Fact>
     Public Sub NewGame_AfterTheDiceWereSpent_StartsWithAllDiceEnabled()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    frm.Die1.Enabled = False
                    frm.Die2.Enabled = False
                    NewGame(frm, HumanOpponent, HumanOpponent)
@@ -33,8 +31,7 @@ Public Class SlipTests
     <Fact>
     Public Sub ComputerWithoutAMove_PassesTheTurnOnce()
         Ui.Run(Sub()
-                   Dim frm As MainFrm = Ui.Start()
-                   NewGame(frm, HumanOpponent, HumanOpponent)
+                   Dim frm As MainFrm = NewBoard()
                    PlayerSequence(0).myTypeOfPlayer = ComputerOpponent
                    For i = 0 To NumberOfPieces - 1
                        Pawns(i).MyCurrentLocation = "park_green"

@@ -177,6 +177,15 @@ Friend Module Board
     End Sub
 
     ''' <summary>
+    ''' A new start, then a new game between two persons.
+    ''' </summary>
+    Function NewBoard() As MainFrm
+        Dim frm As MainFrm = Ui.Start()
+        NewGame(frm, HumanOpponent, HumanOpponent)
+        Return frm
+    End Function
+
+    ''' <summary>
     ''' Moves count pieces of the colour from their Start onto the cell, as earlier moves would.
     ''' </summary>
     Sub Put(cell As PictureBox, color As String, count As Integer)
