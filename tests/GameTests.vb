@@ -69,11 +69,8 @@ Public Class GameTests
     Public Sub Cast_WithoutAMove_PassesTheTurn()
         Ui.Run(Sub()
                    Dim frm As MainFrm = NewBoard()
-                   For i = 0 To NumberOfPieces - 1
-                       Pawns(i).MyCurrentLocation = "park_green"
-                   Next
-                   Pawns(0).MyCurrentLocation = "c24"
-                   frm.c24.Tag = "Green"
+                   Put(frm.park_green, "Green", 5)
+                   Put(frm.c24, "Green", 1)
                    Roll(frm, 3, 4)
                    Assert.Contains("Player Green has no possible moves. Turn goes to next player.", frm.lst_log.Items.Cast(Of String))
                    Assert.Equal(1, CurrentPlayer)

@@ -18,11 +18,15 @@ Public Class SlipTests
     End Sub
 
     <Fact>
-    Public Sub NewGame_AfterTheDiceWereSpent_StartsWithAllDiceEnabled()
+    Public Sub NewGame_AfterAWinThatSpentTheDice_StartsWithAllDiceEnabled()
         Ui.Run(Sub()
                    Dim frm As MainFrm = NewBoard()
-                   frm.Die1.Enabled = False
-                   frm.Die2.Enabled = False
+                   Put(frm.park_green, "Green", 5)
+                   Put(frm.c22, "Green", 1)
+                   Roll(frm, 1, 2)
+                   Ui.Answer(Ui.Ok)
+                   Drag(frm.c22, frm.park_green)
+                   Assert.Equal("Idle", GameStage)
                    NewGame(frm, HumanOpponent, HumanOpponent)
                    Assert.True(frm.Die1.Enabled And frm.Die2.Enabled)
                End Sub)
@@ -33,12 +37,8 @@ Public Class SlipTests
         Ui.Run(Sub()
                    Dim frm As MainFrm = NewBoard()
                    PlayerSequence(0).myTypeOfPlayer = ComputerOpponent
-                   For i = 0 To NumberOfPieces - 1
-                       Pawns(i).MyCurrentLocation = "park_green"
-                   Next
-                   Pawns(0).MyCurrentLocation = "c22"
-                   frm.c22.Tag = "Green"
-                   frm.Start_Green.Tag = ""
+                   Put(frm.park_green, "Green", 5)
+                   Put(frm.c22, "Green", 1)
                    Roll(frm, 5, 6)
                    Assert.Equal(1, CurrentPlayer)
                    Assert.True(Waiting4Dice)
