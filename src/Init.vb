@@ -703,6 +703,7 @@ Module Init
 
                 Case "P"
                     If Debugrun Then WriteLog("[GetBoardValueForColors] veld " & cel.Name)
+                    If GetNumberOfPiecesInCell(cel) = 0 Then Continue For
                     Select Case CellPopuationColor
                         Case "Green"
                             GreenValue = GreenValue + 1000000

@@ -9,16 +9,15 @@ Partial Public Class MainFrm
         StartingUp = True
 
         LogDir = Path.Combine(My.Application.Info.DirectoryPath, "log")
-        ' The date and time parts are not zero-padded, so file names can be ambiguous and do not
-        ' sort by time. For example, month 1 day 12 and month 11 day 2 both give "112". Only the
-        ' path is built here; no file or folder is created.
+        ' The date and time parts are zero-padded, so no two moments share a file name and the
+        ' names sort by time. Only the path is built here; no file or folder is created.
         DebugLogFile = Path.Combine(LogDir, "Debugrun_" & _
                                     Date.Now.Year.ToString() & _
-                                    Date.Now.Month.ToString() & _
-                                    Date.Now.Day.ToString() & _
-                                    Date.Now.Hour.ToString() & _
-                                    Date.Now.Minute.ToString() & _
-                                    Date.Now.Second.ToString() & _
+                                    Date.Now.Month.ToString("00") & _
+                                    Date.Now.Day.ToString("00") & _
+                                    Date.Now.Hour.ToString("00") & _
+                                    Date.Now.Minute.ToString("00") & _
+                                    Date.Now.Second.ToString("00") & _
                                         ".log")
         ' Only 6 and 15 pieces are handled below. Any other setting leaves NumberOfDice and both
         ' park images unchanged, while the rest of the setup still runs.

@@ -72,7 +72,7 @@ Partial Public Class MainFrm
         ' their holding box.
         dice_marker_1.Parent = dice_kader_park
         dice_marker_2.Parent = dice_kader_park
-        dice_marker_2.Parent = dice_kader_park
+        dice_marker_3.Parent = dice_kader_park
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click

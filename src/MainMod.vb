@@ -136,8 +136,8 @@ Module MainMod
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
             If Debugrun Then WriteLog(ex.Message)
             If Debugrun Then WriteLog(ex.StackTrace)
-            If Debugrun Then WriteLog(ex.InnerException.Message)
-            If Debugrun Then WriteLog(ex.InnerException.Source)
+            If Debugrun Then WriteLog(ex.InnerException?.Message)
+            If Debugrun Then WriteLog(ex.InnerException?.Source)
             If Debugrun Then WriteLog("----------------------")
             MsgBox("[ProcessThisTurn] Error: " & ex.Message)
         End Try
@@ -165,8 +165,8 @@ Module MainMod
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
             If Debugrun Then WriteLog(ex.Message)
             If Debugrun Then WriteLog(ex.StackTrace)
-            If Debugrun Then WriteLog(ex.InnerException.Message)
-            If Debugrun Then WriteLog(ex.InnerException.Source)
+            If Debugrun Then WriteLog(ex.InnerException?.Message)
+            If Debugrun Then WriteLog(ex.InnerException?.Source)
             If Debugrun Then WriteLog("----------------------")
             MsgBox("[DoBoardMouseMove] Error: " & ex.Message)
         End Try
@@ -180,7 +180,7 @@ Module MainMod
 
             Try
                 ' if we're a bit slow in clicking the CTRL-key we still want to have stack move
-                If GetAsyncKeyState(17) = -32767 Then
+                If GetAsyncKeyState(17) < 0 Then
                     MoveStack = True
                 Else
                     MoveStack = False
@@ -250,8 +250,8 @@ Module MainMod
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
             If Debugrun Then WriteLog(ex.Message)
             If Debugrun Then WriteLog(ex.StackTrace)
-            If Debugrun Then WriteLog(ex.InnerException.Message)
-            If Debugrun Then WriteLog(ex.InnerException.Source)
+            If Debugrun Then WriteLog(ex.InnerException?.Message)
+            If Debugrun Then WriteLog(ex.InnerException?.Source)
             If Debugrun Then WriteLog("----------------------")
             MsgBox("[DoBoardMouseDown] Error: " & ex.Message)
         End Try
@@ -395,8 +395,8 @@ Module MainMod
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
             If Debugrun Then WriteLog(ex.Message)
             If Debugrun Then WriteLog(ex.StackTrace)
-            If Debugrun Then WriteLog(ex.InnerException.Message)
-            If Debugrun Then WriteLog(ex.InnerException.Source)
+            If Debugrun Then WriteLog(ex.InnerException?.Message)
+            If Debugrun Then WriteLog(ex.InnerException?.Source)
             If Debugrun Then WriteLog("----------------------")
             MsgBox("[DoMoveFromStart] Error: " & ex.Message)
         End Try
@@ -499,7 +499,7 @@ Module MainMod
             MainFrm.dice_marker_3.Visible = False
             MainFrm.dice_marker_1.Parent = MainFrm.dice_kader_park
             MainFrm.dice_marker_2.Parent = MainFrm.dice_kader_park
-            MainFrm.dice_marker_2.Parent = MainFrm.dice_kader_park
+            MainFrm.dice_marker_3.Parent = MainFrm.dice_kader_park
             ' At this point the drop cell's Tag still holds the dice letters (A, B, C) placed
             ' there by DoMoveFromStart or ProcessThisTurn. It must be read before the Tag is
             ' overwritten with the player colour below, or no die would be disabled and the
@@ -582,8 +582,8 @@ Module MainMod
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
             If Debugrun Then WriteLog(ex.Message)
             If Debugrun Then WriteLog(ex.StackTrace)
-            If Debugrun Then WriteLog(ex.InnerException.Message)
-            If Debugrun Then WriteLog(ex.InnerException.Source)
+            If Debugrun Then WriteLog(ex.InnerException?.Message)
+            If Debugrun Then WriteLog(ex.InnerException?.Source)
             If Debugrun Then WriteLog("----------------------")
             MsgBox("[DoBoardDragDrop] Error: " & ex.Message)
         End Try
@@ -749,8 +749,8 @@ Module MainMod
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
             If Debugrun Then WriteLog(ex.Message)
             If Debugrun Then WriteLog(ex.StackTrace)
-            If Debugrun Then WriteLog(ex.InnerException.Message)
-            If Debugrun Then WriteLog(ex.InnerException.Source)
+            If Debugrun Then WriteLog(ex.InnerException?.Message)
+            If Debugrun Then WriteLog(ex.InnerException?.Source)
             If Debugrun Then WriteLog("----------------------")
             MsgBox("[DoBoardDragEnter] Error: " & ex.Message)
         End Try
@@ -763,7 +763,7 @@ Module MainMod
             MainFrm.dice_marker_3.Visible = False
             MainFrm.dice_marker_1.Parent = MainFrm.dice_kader_park
             MainFrm.dice_marker_2.Parent = MainFrm.dice_kader_park
-            MainFrm.dice_marker_2.Parent = MainFrm.dice_kader_park
+            MainFrm.dice_marker_3.Parent = MainFrm.dice_kader_park
             If MainFrm.focus_kader.Visible Then
                 MainFrm.focus_kader.Visible = False
                 MainFrm.focus_kader.Parent = MainFrm.park
@@ -774,8 +774,8 @@ Module MainMod
             If Debugrun Then WriteLog(GetErrorLineNumber(ex))
             If Debugrun Then WriteLog(ex.Message)
             If Debugrun Then WriteLog(ex.StackTrace)
-            If Debugrun Then WriteLog(ex.InnerException.Message)
-            If Debugrun Then WriteLog(ex.InnerException.Source)
+            If Debugrun Then WriteLog(ex.InnerException?.Message)
+            If Debugrun Then WriteLog(ex.InnerException?.Source)
             If Debugrun Then WriteLog("----------------------")
             MsgBox("[DoBoardDragLeave] Error: " & ex.Message)
         End Try
@@ -926,6 +926,7 @@ Module MainMod
         Try
             Dim Restant As PictureBox = Nothing
             Dim i As Integer = 0
+            Dim Struck As Integer = 0
             Select Case KleurTeVerwijderen
                 Case "Green"
                     Restant = MainFrm.Start_Green
@@ -938,9 +939,10 @@ Module MainMod
             For i = 0 To Pawns.Length - 1
                 If Pawns(i).MyColor = KleurTeVerwijderen And Pawns(i).MyCurrentLocation = Bestemming.Name Then
                     Pawns(i).MyCurrentLocation = Restant.Name
+                    Struck += 1
                 End If
             Next
-            If GetNumberOfPiecesInCell(Bestemming) = 1 Then
+            If Struck = 1 Then
                 Log("Striking a " & KleurTeVerwijderen & " piece on destination.")
             Else
                 Log("Striking a " & KleurTeVerwijderen & " stack of pieces on destination.")
