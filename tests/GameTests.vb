@@ -12,7 +12,7 @@ Public Class GameTests
                    Assert.Equal("Running", GameStage)
                    Assert.Equal({"Ann, cast the dice.", "Game on"}, frm.lst_log.Items.Cast(Of String))
                    Assert.Equal(ComputerOpponent, PlayerSequence(1).myTypeOfPlayer)
-                   Assert.Equal(6, PiecesOn("Start_Green"))
+                   Assert.Equal(6, GetNumberOfPiecesInCell(frm.Start_Green))
                End Sub)
     End Sub
 
@@ -38,7 +38,7 @@ Public Class GameTests
                    frm.NewGameToolStripMenuItem.PerformClick()
                    Assert.Equal("Realy stop current game and reset board?", Ui.Seen.Last())
                    Assert.Equal("Game continues..", frm.status.Text)
-                   Assert.Equal(1, PiecesOn("g1"))
+                   Assert.Equal(1, GetNumberOfPiecesInCell(frm.g1))
                End Sub)
     End Sub
 
@@ -87,13 +87,13 @@ Public Class GameTests
                    Assert.True(frm.Die2.Enabled)
                    Assert.Equal(0, CurrentPlayer)
                    Drag(frm.g2, frm.g5)
-                   Assert.Equal(1, PiecesOn("g5"))
+                   Assert.Equal(1, GetNumberOfPiecesInCell(frm.g5))
                    Assert.Equal(1, CurrentPlayer)
                    Assert.Equal("Turn goes to Player Red", frm.lst_log.Items(1))
                    Roll(frm, 1, 4)
                    Drag(frm.Start_Red, frm.r1)
                    Drag(frm.r1, frm.c4)
-                   Assert.Equal(1, PiecesOn("c4"))
+                   Assert.Equal(1, GetNumberOfPiecesInCell(frm.c4))
                    Assert.Equal("Red", frm.c4.Tag)
                    Assert.Equal(0, CurrentPlayer)
                End Sub)
@@ -107,7 +107,7 @@ Public Class GameTests
                    Put(frm.c5, "Red", 1)
                    Roll(frm, 2, 6)
                    Drag(frm.c3, frm.c5)
-                   Assert.Equal(6, PiecesOn("Start_Red"))
+                   Assert.Equal(6, GetNumberOfPiecesInCell(frm.Start_Red))
                    Assert.Equal("Red", frm.Start_Red.Tag)
                    Assert.Equal("Green", frm.c5.Tag)
                End Sub)
@@ -121,8 +121,8 @@ Public Class GameTests
                    Roll(frm, 2, 5)
                    Drag(frm.c3, frm.c5)
                    Assert.Equal("USER32.DLL not found or unable to load, can't trap state of Control-Key", frm.status.Text)
-                   Assert.Equal(1, PiecesOn("c3"))
-                   Assert.Equal(1, PiecesOn("c5"))
+                   Assert.Equal(1, GetNumberOfPiecesInCell(frm.c3))
+                   Assert.Equal(1, GetNumberOfPiecesInCell(frm.c5))
                End Sub)
     End Sub
 
@@ -133,17 +133,17 @@ Public Class GameTests
                    Roll(frm, 2, 3)
                    Ui.Answer(Sub(f) DirectCast(f, MovesFrm).btn_exit.PerformClick())
                    Ui.Click(frm.move_options)
-                   Assert.Equal(6, PiecesOn("Start_Green"))
-                   Dim chosen As String = ""
+                   Assert.Equal(6, GetNumberOfPiecesInCell(frm.Start_Green))
+                   Dim chosen As PictureBox = Nothing
                    Ui.Answer(Sub(f)
                                  Dim moves As MovesFrm = DirectCast(f, MovesFrm)
                                  moves.lv.Items(0).Selected = True
-                                 chosen = PossibleMoves(MoveIndex).Destination.Name
+                                 chosen = PossibleMoves(MoveIndex).Destination
                                  moves.btn_move.PerformClick()
                              End Sub)
                    Ui.Click(frm.move_options)
-                   Assert.Equal(1, PiecesOn(chosen))
-                   Assert.Equal(5, PiecesOn("Start_Green"))
+                   Assert.Equal(1, GetNumberOfPiecesInCell(chosen))
+                   Assert.Equal(5, GetNumberOfPiecesInCell(frm.Start_Green))
                End Sub)
     End Sub
 
@@ -153,7 +153,7 @@ Public Class GameTests
                    Dim frm As MainFrm = Ui.Start()
                    NewGame(frm, ComputerOpponent, HumanOpponent)
                    WaitFor(Function() CurrentPlayer = 1 And Waiting4Dice, 60)
-                   Assert.True(PiecesOn("Start_Green") < 6)
+                   Assert.True(GetNumberOfPiecesInCell(frm.Start_Green) < 6)
                    Assert.Contains("Turn goes to Player Red", frm.lst_log.Items.Cast(Of String))
                End Sub)
     End Sub

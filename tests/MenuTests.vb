@@ -25,7 +25,7 @@ Public Class MenuTests
                        Global.Duodecim_Scripta.My.Settings.Reload()
                        Dim frm As MainFrm = Ui.Start()
                        Assert.Equal(15, NumberOfPieces)
-                       Assert.Equal(15, PiecesOn("park_green"))
+                       Assert.Equal(15, GetNumberOfPiecesInCell(frm.park_green))
                        Assert.True(frm.Die3.Visible And frm.Die3.Enabled)
                    Finally
                        ChoosePieces(Function(s) s.rb_6_pieces, Function(s) s.btn_ok)

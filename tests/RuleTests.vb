@@ -61,8 +61,8 @@ Public Class RuleTests
                    Dim frm As MainFrm = NewBoard()
                    Put(frm.c5, "Red", 2)
                    StrikeCell("Red", frm.c5)
-                   Assert.Equal(6, PiecesOn("Start_Red"))
-                   Assert.Equal(0, PiecesOn("c5"))
+                   Assert.Equal(6, GetNumberOfPiecesInCell(frm.Start_Red))
+                   Assert.Equal(0, GetNumberOfPiecesInCell(frm.c5))
                    Assert.Equal("Red", frm.Start_Red.Tag)
                    Assert.Same(Global.Duodecim_Scripta.My.MyProject.Forms.graphics.red_06.Image, frm.Start_Red.Image)
                End Sub)
@@ -99,7 +99,7 @@ Public Class RuleTests
                    Assert.Same(frm.c5, PossibleMoves(0).Destination)
                    PlayerSequence(0).myTypeOfPlayer = ComputerOpponent
                    Roll(frm, 2, 6)
-                   Assert.Equal(6, PiecesOn("Start_Red"))
+                   Assert.Equal(6, GetNumberOfPiecesInCell(frm.Start_Red))
                End Sub)
     End Sub
 End Class

@@ -219,10 +219,6 @@ Friend Module Board
         Assert.True(target.AllowDrop, target.Name & " is not open for the drop")
         DoBoardDragDrop(target, Nothing, source, target)
     End Sub
-
-    Function PiecesOn(cell As String) As Integer
-        Return Pawns.Count(Function(p) p.MyCurrentLocation = cell)
-    End Function
 End Module
 
 ''' <summary>
