@@ -13,15 +13,15 @@ Partial Class MainFrm
         Me.NewGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GameRulesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutDuodecimScriptaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HistoryOfDuodecimScriptawwwancientgamesorgToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.RulesInLatinToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutTheLatinInscriptionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.lbl_status = New System.Windows.Forms.StatusStrip()
         Me.status = New System.Windows.Forms.ToolStripStatusLabel()
         Me.Start_Red = New System.Windows.Forms.PictureBox()
@@ -152,7 +152,7 @@ Partial Class MainFrm
         'MenuStrip
         '
         Me.MenuStrip.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ToolStripMenuItem4, Me.HelpToolStripMenuItem})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EditToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.Name = "MenuStrip"
         Me.MenuStrip.Size = New System.Drawing.Size(1026, 24)
@@ -183,12 +183,12 @@ Partial Class MainFrm
         Me.ExitGameToolStripMenuItem.Size = New System.Drawing.Size(179, 22)
         Me.ExitGameToolStripMenuItem.Text = "Exit Game"
         '
-        'ToolStripMenuItem4
+        'EditToolStripMenuItem
         '
-        Me.ToolStripMenuItem4.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsToolStripMenuItem})
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(39, 20)
-        Me.ToolStripMenuItem4.Text = "Edit"
+        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsToolStripMenuItem})
+        Me.EditToolStripMenuItem.Name = "EditToolStripMenuItem"
+        Me.EditToolStripMenuItem.Size = New System.Drawing.Size(39, 20)
+        Me.EditToolStripMenuItem.Text = "Edit"
         '
         'SettingsToolStripMenuItem
         '
@@ -198,34 +198,34 @@ Partial Class MainFrm
         '
         'HelpToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem2, Me.AboutAgonTheQueensGuardsToolStripMenuItem, Me.ToolStripMenuItem3, Me.ProfessorFinkelsAgonGameToolStripMenuItem, Me.HistoryOfDuodecimScriptawwwancientgamesorgToolStripMenuItem, Me.RulesInLatinToolStripMenuItem})
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GameRulesToolStripMenuItem, Me.AboutDuodecimScriptaToolStripMenuItem, Me.AboutProfessorIrvingFinkelToolStripMenuItem, Me.ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem, Me.HistoryOfDuodecimScriptawwwancientgamesorgToolStripMenuItem, Me.AboutTheLatinInscriptionToolStripMenuItem})
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
         '
-        'ToolStripMenuItem2
+        'GameRulesToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(368, 22)
-        Me.ToolStripMenuItem2.Text = "Game Rules ..."
+        Me.GameRulesToolStripMenuItem.Name = "GameRulesToolStripMenuItem"
+        Me.GameRulesToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
+        Me.GameRulesToolStripMenuItem.Text = "Game Rules ..."
         '
-        'AboutAgonTheQueensGuardsToolStripMenuItem
+        'AboutDuodecimScriptaToolStripMenuItem
         '
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem.Name = "AboutAgonTheQueensGuardsToolStripMenuItem"
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
-        Me.AboutAgonTheQueensGuardsToolStripMenuItem.Text = "About Duodecim Scripta ..."
+        Me.AboutDuodecimScriptaToolStripMenuItem.Name = "AboutDuodecimScriptaToolStripMenuItem"
+        Me.AboutDuodecimScriptaToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
+        Me.AboutDuodecimScriptaToolStripMenuItem.Text = "About Duodecim Scripta ..."
         '
-        'ToolStripMenuItem3
+        'AboutProfessorIrvingFinkelToolStripMenuItem
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(368, 22)
-        Me.ToolStripMenuItem3.Text = "About Professor Irving Finkel ..."
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem.Name = "AboutProfessorIrvingFinkelToolStripMenuItem"
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
+        Me.AboutProfessorIrvingFinkelToolStripMenuItem.Text = "About Professor Irving Finkel ..."
         '
-        'ProfessorFinkelsAgonGameToolStripMenuItem
+        'ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem
         '
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem.Name = "ProfessorFinkelsAgonGameToolStripMenuItem"
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
-        Me.ProfessorFinkelsAgonGameToolStripMenuItem.Text = "Professor Finkel's Duodecim Scripta Game (PDF) ..."
+        Me.ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem.Name = "ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem"
+        Me.ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
+        Me.ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem.Text = "Professor Finkel's Duodecim Scripta Game (PDF) ..."
         '
         'HistoryOfDuodecimScriptawwwancientgamesorgToolStripMenuItem
         '
@@ -233,11 +233,11 @@ Partial Class MainFrm
         Me.HistoryOfDuodecimScriptawwwancientgamesorgToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
         Me.HistoryOfDuodecimScriptawwwancientgamesorgToolStripMenuItem.Text = "History of DuodecimScripta (www.ancientgames.org) ..."
         '
-        'RulesInLatinToolStripMenuItem
+        'AboutTheLatinInscriptionToolStripMenuItem
         '
-        Me.RulesInLatinToolStripMenuItem.Name = "RulesInLatinToolStripMenuItem"
-        Me.RulesInLatinToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
-        Me.RulesInLatinToolStripMenuItem.Text = "About the Latin Inscription ..."
+        Me.AboutTheLatinInscriptionToolStripMenuItem.Name = "AboutTheLatinInscriptionToolStripMenuItem"
+        Me.AboutTheLatinInscriptionToolStripMenuItem.Size = New System.Drawing.Size(368, 22)
+        Me.AboutTheLatinInscriptionToolStripMenuItem.Text = "About the Latin Inscription ..."
         '
         'lbl_status
         '

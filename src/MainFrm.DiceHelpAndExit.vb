@@ -75,14 +75,14 @@ Partial Public Class MainFrm
         dice_marker_3.Parent = dice_kader_park
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GameRulesToolStripMenuItem.Click
         ' The help file is looked up beside the executable (argument 0), not in the current
         ' working directory.
         Dim CompleteHelpFileName As String = Path.GetDirectoryName(System.Environment.GetCommandLineArgs(0)) & "\Rules.chm"
         System.Windows.Forms.Help.ShowHelp(Me, CompleteHelpFileName)
     End Sub
 
-    Private Sub AboutAgonTheQueensGuardsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutAgonTheQueensGuardsToolStripMenuItem.Click
+    Private Sub AboutDuodecimScriptaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutDuodecimScriptaToolStripMenuItem.Click
         frmAbout.ShowDialog()
     End Sub
 
@@ -96,7 +96,7 @@ Partial Public Class MainFrm
         End Try
     End Sub
 
-    Private Sub RulesInLatinToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RulesInLatinToolStripMenuItem.Click
+    Private Sub AboutTheLatinInscriptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutTheLatinInscriptionToolStripMenuItem.Click
         Inscription.ShowDialog()
     End Sub
 

@@ -104,15 +104,15 @@ Partial Public Class MainFrm
 
 
     Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles _
-        ToolStripMenuItem3.Click
+        AboutProfessorIrvingFinkelToolStripMenuItem.Click
 
         Finkel.ShowDialog()
 
 
     End Sub
 
-    Private Sub ProfessorFinkelsAgonGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles _
-        ProfessorFinkelsAgonGameToolStripMenuItem.Click
+    Private Sub ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles _
+        ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem.Click
 
         Try
             ' The PDF is looked up next to the executable. If it is missing, the user gets a

@@ -42,10 +42,10 @@ Partial Public Class MainFrm
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitGameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AboutAgonTheQueensGuardsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ProfessorFinkelsAgonGameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GameRulesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutDuodecimScriptaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutProfessorIrvingFinkelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lbl_status As System.Windows.Forms.StatusStrip
     Friend WithEvents status As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Start_Red As System.Windows.Forms.PictureBox
@@ -57,7 +57,7 @@ Partial Public Class MainFrm
     Friend WithEvents pctCurrPlayer As System.Windows.Forms.PictureBox
     Friend WithEvents park_red As System.Windows.Forms.PictureBox
     Friend WithEvents Start_Green As System.Windows.Forms.PictureBox
-    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents c6 As System.Windows.Forms.PictureBox
     Friend WithEvents c5 As System.Windows.Forms.PictureBox
@@ -87,7 +87,7 @@ Partial Public Class MainFrm
     Friend WithEvents pb_temp As System.Windows.Forms.PictureBox
     Friend WithEvents highlight As System.Windows.Forms.PictureBox
     Friend WithEvents HistoryOfDuodecimScriptawwwancientgamesorgToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RulesInLatinToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutTheLatinInscriptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents move_options As System.Windows.Forms.PictureBox
     ''' <summary>
     ''' Unlike the other fields, this type name is unqualified, so it compiles only while

@@ -75,7 +75,7 @@ Public Class MenuTests
         Ui.Run(Sub()
                    Dim frm As MainFrm = Ui.Start()
                    Dim handed As String = Ui.HelpViewer()
-                   frm.ToolStripMenuItem2.PerformClick()
+                   frm.GameRulesToolStripMenuItem.PerformClick()
                    WaitFor(Function() File.Exists(handed))
                    Dim exeFolder As String = Path.GetDirectoryName(Environment.GetCommandLineArgs(0))
                    Assert.Equal(exeFolder & "/Rules.chm", File.ReadAllText(handed).Trim())
@@ -94,14 +94,14 @@ Public Class MenuTests
                    File.Copy(Path.Combine(Path.GetDirectoryName(GetType(MainFrm).Assembly.Location), "duodecim-scripta.pdf"), pdf, True)
                    Try
                        Ui.Answer(Ui.Ok)
-                       frm.ProfessorFinkelsAgonGameToolStripMenuItem.PerformClick()
+                       frm.ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem.PerformClick()
                        Assert.All(Ui.Seen, Sub(said) Assert.StartsWith("Error opening file: ", said))
                    Finally
                        File.Delete(pdf)
                    End Try
                    Ui.Seen.Clear()
                    Ui.Answer(Ui.Ok)
-                   frm.ProfessorFinkelsAgonGameToolStripMenuItem.PerformClick()
+                   frm.ProfessorFinkelsDuodecimScriptaGameToolStripMenuItem.PerformClick()
                    Assert.Equal({"PDF file not found"}, Ui.Seen)
                End Sub)
     End Sub
@@ -127,9 +127,9 @@ Public Class MenuTests
                              End Sub,
                              Sub(f) DirectCast(f, Finkel).btn_ok.PerformClick(),
                              Sub(f) DirectCast(f, Inscription).btn_ok.PerformClick())
-                   frm.AboutAgonTheQueensGuardsToolStripMenuItem.PerformClick()
-                   frm.ToolStripMenuItem3.PerformClick()
-                   frm.RulesInLatinToolStripMenuItem.PerformClick()
+                   frm.AboutDuodecimScriptaToolStripMenuItem.PerformClick()
+                   frm.AboutProfessorIrvingFinkelToolStripMenuItem.PerformClick()
+                   frm.AboutTheLatinInscriptionToolStripMenuItem.PerformClick()
                    Assert.Equal({"About Duodecim Scripta", "About Professor Irving Finkel", "About the Latin Inscription"}, Ui.Seen)
                    Dim info = Global.Duodecim_Scripta.My.MyProject.Application.Info
                    Assert.Equal(info.Title & " Version " & info.Version.ToString, about)
