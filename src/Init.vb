@@ -7,7 +7,7 @@ Module Init
     ''' <summary>
     ''' Set as a side effect of GetNumberOfPiecesInCell and read right after that call.
     ''' </summary>
-    Public CellPopuationColor As String = ""
+    Public CellPopulationColor As String = ""
     Public GreenValue As Integer = 0
     Public RedValue As Integer = 0
 
@@ -103,7 +103,7 @@ Module Init
         Dim MyI As Integer = 0
         Dim bestemming As PictureBox = Nothing
         Dim I As Integer = 0
-        Dim WeAren16yet As Integer = 0
+        Dim TargetCell As Integer = 0
         Dim MyWholeColor As String = PlayerSequence(CurrentPlayer).myColor
         Dim NumberOfPiecesInCell As Integer = 0
         Dim BestemmingsScore As Integer = 0
@@ -143,7 +143,7 @@ Module Init
                         End If
                         ' Example: a 3 and a 5 give 8, so with 2 pieces each moves 4.
                         BestemmingsScore = ScoreEntry.Score \ NumberOfPiecesInCell
-                        If ValidateMove(bron, BestemmingsScore, NumberOfPiecesInCell, WeAren16yet, bestemming) Then ' is it possible such a move
+                        If ValidateMove(bron, BestemmingsScore, NumberOfPiecesInCell, TargetCell, bestemming) Then ' is it possible such a move
                             If PossibleMoves Is Nothing Then
                                 ReDim PossibleMoves(I)
                             Else
@@ -167,15 +167,15 @@ Module Init
                                 ' The entry-row target is the source number plus the step per
                                 ' piece, so g2 with a step of 3 gives g5. Anything past 6 leaves
                                 ' bestemming unchanged.
-                                WeAren16yet = CInt(Right(bron.Name, 1)) + BestemmingsScore
-                                If WeAren16yet <= 6 Then
-                                    bestemming = TryCast(MainFrm.Controls("g" & WeAren16yet), PictureBox)
+                                TargetCell = CInt(Right(bron.Name, 1)) + BestemmingsScore
+                                If TargetCell <= 6 Then
+                                    bestemming = TryCast(MainFrm.Controls("g" & TargetCell), PictureBox)
                                 End If
                             End If
                             If InStr("r1,r2,r3,r4,r5,r6", bron.Name) Then
-                                WeAren16yet = CInt(Right(bron.Name, 1)) + BestemmingsScore
-                                If WeAren16yet <= 6 Then
-                                    bestemming = TryCast(MainFrm.Controls("r" & WeAren16yet), PictureBox)
+                                TargetCell = CInt(Right(bron.Name, 1)) + BestemmingsScore
+                                If TargetCell <= 6 Then
+                                    bestemming = TryCast(MainFrm.Controls("r" & TargetCell), PictureBox)
                                 End If
                             End If
                             ' This second record is added whenever the move is valid. If no entry
@@ -215,7 +215,7 @@ Module Init
                 NumberOfPiecesInCell = 1
                 If (InStr(MyWholeColor, bron.Tag) = 1) Or (InStr(bron.Tag, "A") <> 0) Or (InStr(bron.Tag, "B") <> 0) Or (InStr(bron.Tag, "C") <> 0) Then
                     For Each ScoreEntry As ScorePunctuationsRecord In Score
-                        If ValidateMove(bron, ScoreEntry.Score, NumberOfPiecesInCell, WeAren16yet, bestemming) Then                 ' is it possible such a move
+                        If ValidateMove(bron, ScoreEntry.Score, NumberOfPiecesInCell, TargetCell, bestemming) Then                 ' is it possible such a move
                             If PossibleMoves Is Nothing Then
                                 ReDim PossibleMoves(I)
                             Else
@@ -236,9 +236,9 @@ Module Init
                         ' the move above. They are added only while the target stays within cells
                         ' 1 to 6: g4 with a 2 gives g6, and with a 3 gives nothing.
                         If InStr("g1,g2,g3,g4,g5,g6", bron.Name) Then
-                            WeAren16yet = CInt(Right(bron.Name, 1)) + ScoreEntry.Score
-                            If WeAren16yet <= 6 Then
-                                bestemming = TryCast(MainFrm.Controls("g" & WeAren16yet), PictureBox)
+                            TargetCell = CInt(Right(bron.Name, 1)) + ScoreEntry.Score
+                            If TargetCell <= 6 Then
+                                bestemming = TryCast(MainFrm.Controls("g" & TargetCell), PictureBox)
                                 If PossibleMoves Is Nothing Then
                                     ReDim PossibleMoves(I)
                                 Else
@@ -257,9 +257,9 @@ Module Init
                             End If
                         End If
                         If InStr("r1,r2,r3,r4,r5,r6", bron.Name) Then
-                            WeAren16yet = CInt(Right(bron.Name, 1)) + ScoreEntry.Score
-                            If WeAren16yet <= 6 Then
-                                bestemming = TryCast(MainFrm.Controls("r" & WeAren16yet), PictureBox)
+                            TargetCell = CInt(Right(bron.Name, 1)) + ScoreEntry.Score
+                            If TargetCell <= 6 Then
+                                bestemming = TryCast(MainFrm.Controls("r" & TargetCell), PictureBox)
                                 If PossibleMoves Is Nothing Then
                                     ReDim PossibleMoves(I)
                                 Else
@@ -670,41 +670,41 @@ Module Init
     ''' </summary>
     Sub GetBoardValueForColors()
 
-        Dim tmpI As Integer = 0
-        Dim CelNummer As Integer = 0                        ' how many pieces?
-        Dim MarbleCount As Integer = 0
+        Dim CellNumber As Integer = 0
+        Dim NumberOfPiecesInCell As Integer = 0
+        Dim CellValue As Integer = 0
         Dim Bonus As Integer = 0
         GreenValue = 0
         RedValue = 0
         For Each cel As PictureBox In MainFrm.Controls.OfType(Of PictureBox)()
             If Debugrun Then WriteLog("[GetBoardValueForColors] veld " & cel.Name)
             Select Case Left(cel.Name, 1)
-                Case "r", "g"                                                   ' CelNummer is number of Pieces in cell
+                Case "r", "g"
                     If Debugrun Then WriteLog("[GetBoardValueForColors] veld " & cel.Name)
-                    CelNummer = GetNumberOfPiecesInCell(cel)
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & CType(CelNummer, String))
-                    If CelNummer = 0 Then
+                    NumberOfPiecesInCell = GetNumberOfPiecesInCell(cel)
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & CType(NumberOfPiecesInCell, String))
+                    If NumberOfPiecesInCell = 0 Then
                         Continue For
                     End If
                     ' Everything after the first letter must be numeric, so every r, g or c
                     ' PictureBox on the form needs a numeric suffix.
-                    tmpI = CInt(Right(cel.Name, (cel.Name.Length - 1)))
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] nummer = " & CType(tmpI, String))
-                    MarbleCount = tmpI * 10
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(MarbleCount, String))
+                    CellNumber = CInt(Right(cel.Name, (cel.Name.Length - 1)))
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] nummer = " & CType(CellNumber, String))
+                    CellValue = CellNumber * 10
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(CellValue, String))
                     If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
-                    ' CellPopuationColor comes from the GetNumberOfPiecesInCell call above.
-                    Select Case CellPopuationColor
+                    ' CellPopulationColor comes from the GetNumberOfPiecesInCell call above.
+                    Select Case CellPopulationColor
                         Case "Green"
-                            GreenValue = GreenValue + MarbleCount
+                            GreenValue = GreenValue + CellValue
                         Case "Red"
-                            RedValue = RedValue + MarbleCount
+                            RedValue = RedValue + CellValue
                     End Select
 
                 Case "P"
                     If Debugrun Then WriteLog("[GetBoardValueForColors] veld " & cel.Name)
                     If GetNumberOfPiecesInCell(cel) = 0 Then Continue For
-                    Select Case CellPopuationColor
+                    Select Case CellPopulationColor
                         Case "Green"
                             GreenValue = GreenValue + 1000000
                             If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(GreenValue, String))
@@ -718,33 +718,33 @@ Module Init
                     End Select
                 Case "c"                                            ' racetrack, two or more pieces in a cell give a bonus
                     If Debugrun Then WriteLog("[GetBoardValueForColors] veld " & cel.Name)
-                    CelNummer = GetNumberOfPiecesInCell(cel)
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & CType(CelNummer, String))
-                    If CelNummer Then
-                        tmpI = CInt(Right(cel.Name, (cel.Name.Length - 1)))
+                    NumberOfPiecesInCell = GetNumberOfPiecesInCell(cel)
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & CType(NumberOfPiecesInCell, String))
+                    If NumberOfPiecesInCell Then
+                        CellNumber = CInt(Right(cel.Name, (cel.Name.Length - 1)))
                         ' A track cell is worth 60 plus eleven times its number: c5 gives 115, and
                         ' with two pieces 4115 after the bonus below.
-                        MarbleCount = 60 + tmpI + tmpI * 10
-                        If Debugrun Then WriteLog("[GetBoardValueForColors] waarde zonder BONUS= " & CType(MarbleCount, String))
+                        CellValue = 60 + CellNumber + CellNumber * 10
+                        If Debugrun Then WriteLog("[GetBoardValueForColors] waarde zonder BONUS= " & CType(CellValue, String))
                         ' Bonus: 2 pieces give 4000, more pieces give their number
 
-                        If CelNummer = 2 Then
+                        If NumberOfPiecesInCell = 2 Then
                             Bonus = 4000
-                        ElseIf CelNummer > 2 Then
-                            Bonus = CelNummer
+                        ElseIf NumberOfPiecesInCell > 2 Then
+                            Bonus = NumberOfPiecesInCell
                         Else
                             Bonus = 0
                         End If
                         If Debugrun Then WriteLog("[GetBoardValueForColors] Bonus = " & CType(Bonus, String))
-                        MarbleCount = MarbleCount + Bonus
-                        Select Case CellPopuationColor
+                        CellValue = CellValue + Bonus
+                        Select Case CellPopulationColor
                             Case "Green"
-                                GreenValue = GreenValue + MarbleCount
+                                GreenValue = GreenValue + CellValue
                                 If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(GreenValue, String))
                                 If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
 
                             Case "Red"
-                                RedValue = RedValue + MarbleCount
+                                RedValue = RedValue + CellValue
                                 If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(RedValue, String))
                                 If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
 
@@ -809,10 +809,10 @@ Module Init
 
         For Each mypawn In Pawns
             If mypawn.MyCurrentLocation = bestemming.Name Then
-                ' Side effect: callers read CellPopuationColor right after this call. It ends as
+                ' Side effect: callers read CellPopulationColor right after this call. It ends as
                 ' the color of the last matching pawn in Pawns order (red after green). It keeps
                 ' its old value when the cell is empty.
-                CellPopuationColor = mypawn.MyColor
+                CellPopulationColor = mypawn.MyColor
                 TempCount = TempCount + 1
             End If
         Next
@@ -823,11 +823,11 @@ Module Init
         ' every pb tagged A, B or C gets its color tag back (or an empty tag)
         For Each cel As PictureBox In MainFrm.Controls.OfType(Of PictureBox)()
             If (InStr(cel.Tag, "A") <> 0) Or (InStr(cel.Tag, "B") <> 0) Or (InStr(cel.Tag, "C") <> 0) Then
-                ' This count also sets CellPopuationColor, which the Else branch relies on.
+                ' This count also sets CellPopulationColor, which the Else branch relies on.
                 If (GetNumberOfPiecesInCell(cel)) = 0 Then ' the pb does not hold Pawns
                     cel.Tag = ""  ' So make tag empty
                 Else           'pb does hold pawns
-                    cel.Tag = CellPopuationColor
+                    cel.Tag = CellPopulationColor
                 End If
             End If
         Next cel

@@ -101,37 +101,37 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub park_green_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles park_green.DragEnter
-        Dim zbp As PictureBox = CType(sender, PictureBox)
-        DoBoardDragEnter(sender, e, zbp)
+        Dim PB As PictureBox = CType(sender, PictureBox)
+        DoBoardDragEnter(sender, e, PB)
     End Sub
 
     Private Sub park_red_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles park_red.DragEnter
-        Dim zbp As PictureBox = CType(sender, PictureBox)
-        DoBoardDragEnter(sender, e, zbp)
+        Dim PB As PictureBox = CType(sender, PictureBox)
+        DoBoardDragEnter(sender, e, PB)
     End Sub
 
     Private Sub park_green_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles park_green.DragLeave
-        Dim zbp As PictureBox = g3
-        DoBoardDragLeave(sender, e, zbp)
+        Dim PB As PictureBox = g3
+        DoBoardDragLeave(sender, e, PB)
     End Sub
 
     Private Sub park_red_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles park_red.DragLeave
-        Dim zbp As PictureBox = g3
-        DoBoardDragLeave(sender, e, zbp)
+        Dim PB As PictureBox = g3
+        DoBoardDragLeave(sender, e, PB)
     End Sub
 
     Private Sub park_green_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles park_green.DragDrop
         ' The dragged data is the piece's PictureBox, and the park that receives the drop is the
         ' destination.
-        Dim zbp As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim b As PictureBox = CType(sender, PictureBox)
-        DoBoardDragDrop(sender, e, zbp, b)
+        Dim PB As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropOn As PictureBox = CType(sender, PictureBox)
+        DoBoardDragDrop(sender, e, PB, DropOn)
     End Sub
 
     Private Sub park_red_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles park_red.DragDrop
-        Dim zbp As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim b As PictureBox = CType(sender, PictureBox)
-        DoBoardDragDrop(sender, e, zbp, b)
+        Dim PB As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
+        Dim DropOn As PictureBox = CType(sender, PictureBox)
+        DoBoardDragDrop(sender, e, PB, DropOn)
     End Sub
 
     Private Sub move_options_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles move_options.Click

@@ -525,7 +525,7 @@ Module MainMod
             If GetNumberOfPiecesInCell(pb_source) = 0 Then
                 pb_source.Tag = ""
             Else
-                pb_source.Tag = CellPopuationColor
+                pb_source.Tag = CellPopulationColor
             End If
 
             RestoreAllTags()

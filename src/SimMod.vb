@@ -6,7 +6,7 @@ Module SimMod
 
 #Region "GREEN-computer"
     ''' <summary>
-    ''' Called from PlaceGreenpawn
+    ''' Called from ProcessThisTurn and MainFrm.move_options_Click.
     ''' </summary>
     Public Sub AnalyseGreenMoves()
         ' Scores every legal green move on SimPawns and leaves PossibleMoves sorted with the
@@ -48,7 +48,7 @@ Module SimMod
             anPieces2Move = PossibleMoves(I).NumberOfPiecesInvolved
             nTotalPiecesInCell = GetNumberOfPiecesInCell(PossibleMoves(I).Destination)
             '26 01 2014 ivm double kicking *
-            If CellPopuationColor = ActiveColor Then
+            If CellPopulationColor = ActiveColor Then
                 ' When the destination is held by the opponent, it is passed as HitField so its
                 ' pieces are sent back to their base.
                 SimulateAMove(PossibleMoves(I).Source.Name, PossibleMoves(I).Destination.Name, anPieces2Move, nTotalPiecesInCell, PossibleMoves(I).Destination.Name)
@@ -93,7 +93,7 @@ Module SimMod
 #Region "RED-computer"
 
     ''' <summary>
-    '''  Called from PlaceGreenpawn
+    '''  Called from ProcessThisTurn and MainFrm.move_options_Click.
     ''' </summary>
     Public Sub AnalyseRedMoves()
         Dim I As Integer = 0
@@ -137,7 +137,7 @@ Module SimMod
             End If
 
             '26 01 2014 ivm double kicking *
-            If CellPopuationColor = ActiveColor Then  '( *)
+            If CellPopulationColor = ActiveColor Then  '( *)
                 SimulateAMove(PossibleMoves(I).Source.Name, PossibleMoves(I).Destination.Name, anPieces2Move, nTotalPiecesInCell, PossibleMoves(I).Destination.Name)
             Else
                 SimulateAMove(PossibleMoves(I).Source.Name, PossibleMoves(I).Destination.Name, anPieces2Move, nTotalPiecesInCell)
@@ -171,17 +171,17 @@ Module SimMod
 
 #Region "More Computer"
     ''' <summary>
-    ''' CheckSimFields2Place
+    ''' The SimPawns counterpart of GetNumberOfPiecesInCell, for a cell given by name.
     ''' </summary>
     Public Function GetNumberOfPiecesInCellName(ByVal bestemming As String) As Integer
-        ' Counts SimPawns at the named location. As a side effect it sets CellPopuationColor to
+        ' Counts SimPawns at the named location. As a side effect it sets CellPopulationColor to
         ' the colour of the last match, and leaves it unchanged when the count is 0.
         Dim NumberOfPawnsInCell As Integer = 0
 
         'Count the pawns in the designated cell
         For Each ChekkedPawn As PawnRecord In SimPawns
             If ChekkedPawn.MyCurrentLocation = bestemming Then
-                CellPopuationColor = ChekkedPawn.MyColor
+                CellPopulationColor = ChekkedPawn.MyColor
                 NumberOfPawnsInCell += 1
             End If
         Next
@@ -200,61 +200,61 @@ Module SimMod
         ' in a park adds 1,000,000, which outweighs any board position.
         Dim AantalPionneninCel As Integer = 0
         Dim posValue As Integer = 0
-        Dim selPawnValue As Integer = 0
-        Dim DieCount As Integer = 0 'single Eyed Mans value
+        Dim CellNumber As Integer = 0
+        Dim Bonus As Integer = 0
 
         GreenValue = 0
         RedValue = 0
 
         For I = 0 To (SimPawns.Length - 1)
             posValue = 0
-            DieCount = 0
-            Dim l_MCL As String = SimPawns(I).MyCurrentLocation
+            Bonus = 0
+            Dim CurrentLocation As String = SimPawns(I).MyCurrentLocation
 
             ' The first letter picks the rule. Locations starting with any other letter add
             ' nothing. The text after the first letter must convert to a number.
-            Select Case Left(l_MCL, 1)
+            Select Case Left(CurrentLocation, 1)
                 Case "r", "g"
-                    AantalPionneninCel = GetNumberOfPiecesInCellName(l_MCL)
+                    AantalPionneninCel = GetNumberOfPiecesInCellName(CurrentLocation)
                     If AantalPionneninCel = 0 Then Continue For
                     'get the current location of the pawn
-                    selPawnValue = Right(l_MCL, l_MCL.Length - 1)
-                    posValue = 10 + selPawnValue '(10+3)
+                    CellNumber = Right(CurrentLocation, CurrentLocation.Length - 1)
+                    posValue = 10 + CellNumber '(10+3)
                     ' The score is credited to the colour that the count just above found in the
                     ' cell, not read from the pawn itself.
-                    Select Case CellPopuationColor
+                    Select Case CellPopulationColor
                         Case "Green"
                             GreenValue += posValue
                         Case "Red"
                             RedValue += posValue
                     End Select
                 Case "p"
-                    Select Case l_MCL
+                    Select Case CurrentLocation
                         Case "park_green"
                             GreenValue += 1000000
                         Case "park_red"
                             RedValue += 1000000
                     End Select
                 Case "c"
-                    AantalPionneninCel = GetNumberOfPiecesInCellName(l_MCL)
+                    AantalPionneninCel = GetNumberOfPiecesInCellName(CurrentLocation)
                     If AantalPionneninCel = 0 Then Continue For
-                    selPawnValue = Right(l_MCL, l_MCL.Length - 1)
+                    CellNumber = Right(CurrentLocation, CurrentLocation.Length - 1)
                     'get the current location of the pawn
-                    posValue = 60 + selPawnValue + (selPawnValue * 10)
+                    posValue = 60 + CellNumber + (CellNumber * 10)
                     ' Exactly two pieces in a "c" cell add 1000 per pawn, more than two add 80,
                     ' and a single piece adds nothing.
                     If AantalPionneninCel = 2 Then
-                        DieCount = 1000
+                        Bonus = 1000
 
                     Else
                         If AantalPionneninCel > 2 Then
-                            DieCount = 80
+                            Bonus = 80
                         Else
-                            DieCount = 0
+                            Bonus = 0
                         End If
                     End If
-                    posValue += DieCount
-                    Select Case CellPopuationColor
+                    posValue += Bonus
+                    Select Case CellPopulationColor
                         Case "Green"
                             GreenValue += posValue
                         Case "Red"
