@@ -159,7 +159,7 @@ Module Init
                             PossibleMoves(I).NumberOfMoves = ScoreEntry.Score
                             PossibleMoves(I).NumberOfPiecesInvolved = NumberOfPiecesInCell
                             PossibleMoves(I).DoneAsStack = True
-                            PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & CType(PossibleMoves(I).DoneAsStack, String)
+                            PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & PossibleMoves(I).DoneAsStack
                             PossibleMoves(I).Members = ScoreEntry.Members
                             ' and an additional pawn stack of NumberPiecesInCell can be made, so make another PossibleMove
 
@@ -194,7 +194,7 @@ Module Init
                             PossibleMoves(I).NumberOfMoves = ScoreEntry.Score
                             PossibleMoves(I).NumberOfPiecesInvolved = NumberOfPiecesInCell
                             PossibleMoves(I).DoneAsStack = True
-                            PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & CType(PossibleMoves(I).DoneAsStack, String)
+                            PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & PossibleMoves(I).DoneAsStack
                             PossibleMoves(I).Members = ScoreEntry.Members
 
                         End If                  'End If "Is it a valid move"
@@ -229,7 +229,7 @@ Module Init
                             PossibleMoves(I).NumberOfMoves = ScoreEntry.Score
                             PossibleMoves(I).NumberOfPiecesInvolved = 1
                             PossibleMoves(I).DoneAsStack = False
-                            PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & CType(PossibleMoves(I).DoneAsStack, String)
+                            PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & PossibleMoves(I).DoneAsStack
                             PossibleMoves(I).Members = ScoreEntry.Members
                         End If
                         ' Entry-row alternatives are added whether or not ValidateMove accepted
@@ -252,7 +252,7 @@ Module Init
                                 PossibleMoves(I).NumberOfMoves = ScoreEntry.Score
                                 PossibleMoves(I).NumberOfPiecesInvolved = 1
                                 PossibleMoves(I).DoneAsStack = False
-                                PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & CType(PossibleMoves(I).DoneAsStack, String)
+                                PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & PossibleMoves(I).DoneAsStack
                                 PossibleMoves(I).Members = ScoreEntry.Members
                             End If
                         End If
@@ -273,7 +273,7 @@ Module Init
                                 PossibleMoves(I).NumberOfMoves = ScoreEntry.Score
                                 PossibleMoves(I).DoneAsStack = False
                                 PossibleMoves(I).NumberOfPiecesInvolved = 1
-                                PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & CType(PossibleMoves(I).DoneAsStack, String)
+                                PossibleMoves(I).ConCat = PossibleMoves(I).SourceDescription & PossibleMoves(I).DestinationDescription & PossibleMoves(I).NumberOfMoves.ToString & PossibleMoves(I).DoneAsStack
                                 PossibleMoves(I).Members = ScoreEntry.Members
                             End If
                         End If
@@ -329,10 +329,10 @@ Module Init
             Case "c"
                 ' Every occurrence of the first letter is removed, and the rest must be numeric or
                 ' CInt throws.
-                TempInt = FormatRoman(CStr(CInt(Replace(Pb.Name, FirstChar, "")))) ' verwijder het desbetreffende eerste teken
+                TempInt = FormatRoman(CInt(Replace(Pb.Name, FirstChar, ""))) ' verwijder het desbetreffende eerste teken
                 Result = "Racetrack " & TempInt
             Case "g", "r"
-                TempInt = FormatRoman(CStr(CInt(Replace(Pb.Name, FirstChar, ""))))
+                TempInt = FormatRoman(CInt(Replace(Pb.Name, FirstChar, "")))
                 Result = "Entry " & TempInt
             Case "P"
                 Result = "Bear Off to Tray"
@@ -682,16 +682,16 @@ Module Init
                 Case "r", "g"
                     If Debugrun Then WriteLog("[GetBoardValueForColors] veld " & cel.Name)
                     NumberOfPiecesInCell = GetNumberOfPiecesInCell(cel)
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & CType(NumberOfPiecesInCell, String))
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & NumberOfPiecesInCell)
                     If NumberOfPiecesInCell = 0 Then
                         Continue For
                     End If
                     ' Everything after the first letter must be numeric, so every r, g or c
                     ' PictureBox on the form needs a numeric suffix.
                     CellNumber = CInt(Right(cel.Name, (cel.Name.Length - 1)))
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] nummer = " & CType(CellNumber, String))
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] nummer = " & CellNumber)
                     CellValue = CellNumber * 10
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(CellValue, String))
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CellValue)
                     If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
                     ' CellPopulationColor comes from the GetNumberOfPiecesInCell call above.
                     Select Case CellPopulationColor
@@ -707,25 +707,25 @@ Module Init
                     Select Case CellPopulationColor
                         Case "Green"
                             GreenValue = GreenValue + 1000000
-                            If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(GreenValue, String))
+                            If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & GreenValue)
                             If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
 
                         Case "Red"
                             RedValue = RedValue + 1000000
-                            If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(RedValue, String))
+                            If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & RedValue)
                             If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
 
                     End Select
                 Case "c"                                            ' racetrack, two or more pieces in a cell give a bonus
                     If Debugrun Then WriteLog("[GetBoardValueForColors] veld " & cel.Name)
                     NumberOfPiecesInCell = GetNumberOfPiecesInCell(cel)
-                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & CType(NumberOfPiecesInCell, String))
+                    If Debugrun Then WriteLog("[GetBoardValueForColors] aantal = " & NumberOfPiecesInCell)
                     If NumberOfPiecesInCell Then
                         CellNumber = CInt(Right(cel.Name, (cel.Name.Length - 1)))
                         ' A track cell is worth 60 plus eleven times its number: c5 gives 115, and
                         ' with two pieces 4115 after the bonus below.
                         CellValue = 60 + CellNumber + CellNumber * 10
-                        If Debugrun Then WriteLog("[GetBoardValueForColors] waarde zonder BONUS= " & CType(CellValue, String))
+                        If Debugrun Then WriteLog("[GetBoardValueForColors] waarde zonder BONUS= " & CellValue)
                         ' Bonus: 2 pieces give 4000, more pieces give their number
 
                         If NumberOfPiecesInCell = 2 Then
@@ -735,17 +735,17 @@ Module Init
                         Else
                             Bonus = 0
                         End If
-                        If Debugrun Then WriteLog("[GetBoardValueForColors] Bonus = " & CType(Bonus, String))
+                        If Debugrun Then WriteLog("[GetBoardValueForColors] Bonus = " & Bonus)
                         CellValue = CellValue + Bonus
                         Select Case CellPopulationColor
                             Case "Green"
                                 GreenValue = GreenValue + CellValue
-                                If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(GreenValue, String))
+                                If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & GreenValue)
                                 If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
 
                             Case "Red"
                                 RedValue = RedValue + CellValue
-                                If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & CType(RedValue, String))
+                                If Debugrun Then WriteLog("[GetBoardValueForColors] waarde = " & RedValue)
                                 If Debugrun Then WriteLog("[GetBoardValueForColors] -------------------")
 
                         End Select

@@ -33,10 +33,10 @@ Module MainMod
         MainFrm.pctCurrPlayer.Select()
         With PlayerSequence(CurrentPlayer)
             Select Case .myTypeOfPlayer
-                Case "Human Opponent"
+                Case HumanOpponent
                     MainFrm.txt_info.Text = PlayerSequence(CurrentPlayer).myAlias & ", throw the dice."
                     Bericht(PlayerSequence(CurrentPlayer).myAlias & ", throw the dice.")
-                Case "Computer Opponent"
+                Case ComputerOpponent
                     MainFrm.txt_info.Text = "Computer Opponent " & PlayerSequence(CurrentPlayer).myAlias & " casts the dice."
                     Log("Computer Opponent " & PlayerSequence(CurrentPlayer).myAlias & " casts the die.")
                     Bericht("Computer Opponent " & PlayerSequence(CurrentPlayer).myAlias & " casts the die.")
@@ -83,7 +83,7 @@ Module MainMod
             MainFrm.move_options.Enabled = True
             MainFrm.move_options.Image = graphics.moves_enabled.Image
 
-            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
                 Bericht("Computer Opponent " & PlayerSequence(CurrentPlayer).myAlias & " analyses possible moves.")
                 Select Case PlayerSequence(CurrentPlayer).myColor
                     Case "Green"
@@ -180,7 +180,7 @@ Module MainMod
 
             Try
                 ' if we're a bit slow in clicking the CTRL-key we still want to have stack move
-                If GetAsyncKeyState(17) < 0 Then
+                If GetAsyncKeyState(Keys.ControlKey) < 0 Then
                     MoveStack = True
                 Else
                     MoveStack = False
@@ -565,10 +565,10 @@ Module MainMod
             ' if we get here then it was a simple move, no striking, but more moves are to be performed
             ' controle given back to current player,  unless a computer opponent
             Select Case PlayerSequence(CurrentPlayer).myTypeOfPlayer
-                Case "Human Opponent"
+                Case HumanOpponent
                     MainFrm.txt_info.Text = PlayerSequence(CurrentPlayer).myAlias & ", choose your next move(s)."
                     Bericht(PlayerSequence(CurrentPlayer).myAlias & ", choose your next move(s).")
-                Case "Computer Opponent"
+                Case ComputerOpponent
                     MainFrm.txt_info.Text = "Computer Opponent " & PlayerSequence(CurrentPlayer).myAlias & " analyses remaining move(s)."
                     Bericht("Computer Opponent " & PlayerSequence(CurrentPlayer).myAlias & " analyses remaining move(s).")
                     ' For a computer player each further move re-enters ProcessThisTurn from
@@ -854,10 +854,6 @@ Module MainMod
             Dim XDest As Long = Bestemming.Location.X
             Dim YDest As Long = Bestemming.Location.Y
 
-            Xpos = MainFrm.pb_temp.Location.X
-            Ypos = MainFrm.pb_temp.Location.Y
-            XDest = Bestemming.Location.X
-            YDest = Bestemming.Location.Y
             ' On the same row the image moves 4 px every 10 ms. Otherwise it takes 10 px vertical
             ' steps every 50 ms with X advanced in proportion: from (100,200) to (160,100) Dif is
             ' 60/100 = 0.6, so each step moves Y by -10 and X by +6.
@@ -1045,8 +1041,7 @@ Module MainMod
 
     Public Function GetErrorLineNumber(ByRef ex As Exception) As String
         Dim FileAndLineNumber As String
-        Dim st As New StackTrace(True)
-        st = New StackTrace(ex, True)
+        Dim st As New StackTrace(ex, True)
         ' Frame 0 is where the exception was thrown. The line number reads 0 when no debug symbols
         ' are available.
         FileAndLineNumber = "Error at Line: " & st.GetFrame(0).GetFileLineNumber.ToString

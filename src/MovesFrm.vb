@@ -72,11 +72,10 @@ Public Class MovesFrm
         btn_move.Enabled = True
     End Sub
     Private Sub lv_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lv.SelectedIndexChanged
-        Dim y As Integer = lv.SelectedItems.Count
         ' Hide every marker before handling the new selection, so dice marked for the previous
         ' move are cleared, including when nothing is selected.
         ParkMarkers()
-        Select Case y
+        Select Case lv.SelectedItems.Count
             Case 0
                 btn_move.Enabled = False
                 Exit Sub
