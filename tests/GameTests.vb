@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs of a game: new game, cast, moves, strike, piles, move list, computer, win, stop, log.
+''' A game: new game, cast, moves, strike, piles, move list, computer, win, stop, log.
 ''' </summary>
 <Collection("Game")>
 Public Class GameTests

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The menus' jobs: Settings, Exit and the Help menu.
+''' The menus: Settings, Exit and the Help menu.
 ''' </summary>
 <Collection("Game")>
 Public Class MenuTests

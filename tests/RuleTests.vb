@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rules the jobs rest on, on positions set up in a new game between two persons.
+''' The rules of play, on positions set up in a new game between two persons.
 ''' </summary>
 <Collection("Game")>
 Public Class RuleTests

@@ -1,5 +1,5 @@
 <Collection("Game")>
-Public Class SlipTests
+Public Class NewGameAndTurnTests
 
     <Fact>
     Public Sub NewGame_AfterStop_ClearsEveryBoardCell()
