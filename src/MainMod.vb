@@ -420,7 +420,6 @@ Module MainMod
                 Exit Sub
             End If
             Dim Done As Integer = 0
-            Dim AantalPunten As Integer = 0
             Dim KleurTeVerwijderen As String = ""
             Dim Suffix As String = ""
             ' source cell can be a playerpicutrebox like g1 or r2
@@ -504,8 +503,8 @@ Module MainMod
             ' there by DoMoveFromStart or ProcessThisTurn. It must be read before the Tag is
             ' overwritten with the player colour below, or no die would be disabled and the
             ' end-of-turn test would not see the score as spent.
-            For Each Stb As String In CType(pb_sender.Tag.split(","), String())
-                Select Case Stb
+            For Each DieLetter As String In CType(pb_sender.Tag.split(","), String())
+                Select Case DieLetter
                     Case "A"
                         MainFrm.Die1.Image = graphics.pb_dice_used.Image
                         MainFrm.Die1.Enabled = False
@@ -718,8 +717,8 @@ Module MainMod
             e.Effect = DragDropEffects.Copy
             ' The Tag of a drop-enabled cell holds the dice letters that reach it. The matching
             ' dice get a marker so the player sees which dice the drop would spend.
-            For Each Stb As String In CType(pb.Tag.split(","), String())
-                Select Case Stb
+            For Each DieLetter As String In CType(pb.Tag.split(","), String())
+                Select Case DieLetter
                     Case "A"
                         MainFrm.dice_marker_1.Parent = MainFrm.Die1
                         MainFrm.dice_marker_1.Location = New System.Drawing.Point(0, 0)
@@ -783,7 +782,6 @@ Module MainMod
 
 
     Public Sub DoBoardMouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Ik As PictureBox = sender
         ZetMetMuisToegestaan = False
         Exit Sub
     End Sub
