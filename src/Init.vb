@@ -322,18 +322,18 @@ Module Init
         ' netjes Pb afdrukken
         Dim Result As String = Pb.Name
         Dim FirstChar As String = Left(Pb.Name, 1)
-        Dim TempInt As String = ""
+        Dim RomanNumeral As String = ""
         Select Case FirstChar
             Case "S"
                 Result = "Start "
             Case "c"
                 ' Every occurrence of the first letter is removed, and the rest must be numeric or
                 ' CInt throws.
-                TempInt = FormatRoman(CInt(Replace(Pb.Name, FirstChar, ""))) ' verwijder het desbetreffende eerste teken
-                Result = "Racetrack " & TempInt
+                RomanNumeral = FormatRoman(CInt(Replace(Pb.Name, FirstChar, ""))) ' verwijder het desbetreffende eerste teken
+                Result = "Racetrack " & RomanNumeral
             Case "g", "r"
-                TempInt = FormatRoman(CInt(Replace(Pb.Name, FirstChar, "")))
-                Result = "Entry " & TempInt
+                RomanNumeral = FormatRoman(CInt(Replace(Pb.Name, FirstChar, "")))
+                Result = "Entry " & RomanNumeral
             Case "P"
                 Result = "Bear Off to Tray"
         End Select
