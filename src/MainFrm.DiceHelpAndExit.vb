@@ -75,7 +75,7 @@ Partial Public Class MainFrm
         dice_marker_3.Parent = dice_kader_park
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GameRulesToolStripMenuItem.Click
+    Private Sub GameRulesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GameRulesToolStripMenuItem.Click
         ' The help file is looked up beside the executable (argument 0), not in the current
         ' working directory.
         Dim CompleteHelpFileName As String = Path.GetDirectoryName(System.Environment.GetCommandLineArgs(0)) & "\Rules.chm"

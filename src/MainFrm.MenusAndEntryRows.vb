@@ -103,7 +103,7 @@ Partial Public Class MainFrm
     End Sub
 
 
-    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles _
+    Private Sub AboutProfessorIrvingFinkelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles _
         AboutProfessorIrvingFinkelToolStripMenuItem.Click
 
         Finkel.ShowDialog()
