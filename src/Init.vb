@@ -624,9 +624,6 @@ Module Init
                 cel.Tag = ""
             End If
         Next cel
-        'SET r1 .. r6, g1 .. g6 empty.
-        MainFrm.r1.Image = Nothing : MainFrm.r2.Image = Nothing : MainFrm.r3.Image = Nothing : MainFrm.r4.Image = Nothing : MainFrm.r5.Image = Nothing : MainFrm.r6.Image = Nothing
-        MainFrm.g1.Image = Nothing : MainFrm.g2.Image = Nothing : MainFrm.g3.Image = Nothing : MainFrm.g4.Image = Nothing : MainFrm.g5.Image = Nothing : MainFrm.g6.Image = Nothing
         MainFrm.park_green.Image = Nothing : MainFrm.park_red.Image = Nothing
         Select Case NumberOfPieces
             Case 6
